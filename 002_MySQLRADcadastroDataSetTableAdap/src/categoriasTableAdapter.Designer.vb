@@ -1,0 +1,327 @@
+
+'''<summary>
+'''Represents the connection and commands used to retrieve and save data.
+'''</summary>
+<Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.ComponentModel.DataObjectAttribute(true),  _
+ Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+    ", Version=8.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+ Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0")>  _
+Public Class categoriasTableAdapter
+    Inherits Global.System.ComponentModel.Component
+    
+    Private WithEvents _adapter As Global.MySql.Data.MySqlClient.MySqlDataAdapter
+    
+    Private _connection As Global.MySql.Data.MySqlClient.MySqlConnection
+    
+    Private _transaction As Global.MySql.Data.MySqlClient.MySqlTransaction
+    
+    Private _commandCollection() As Global.MySql.Data.MySqlClient.MySqlCommand
+    
+    Private _clearBeforeFill As Boolean
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Public Sub New()
+        MyBase.New
+        Me.ClearBeforeFill = true
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Protected Friend ReadOnly Property Adapter() As Global.MySql.Data.MySqlClient.MySqlDataAdapter
+        Get
+            If (Me._adapter Is Nothing) Then
+                Me.InitAdapter
+            End If
+            Return Me._adapter
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Property Connection() As Global.MySql.Data.MySqlClient.MySqlConnection
+        Get
+            If (Me._connection Is Nothing) Then
+                Me.InitConnection
+            End If
+            Return Me._connection
+        End Get
+        Set
+            Me._connection = value
+            If (Not (Me.Adapter.InsertCommand) Is Nothing) Then
+                Me.Adapter.InsertCommand.Connection = value
+            End If
+            If (Not (Me.Adapter.DeleteCommand) Is Nothing) Then
+                Me.Adapter.DeleteCommand.Connection = value
+            End If
+            If (Not (Me.Adapter.UpdateCommand) Is Nothing) Then
+                Me.Adapter.UpdateCommand.Connection = value
+            End If
+            Dim i As Integer = 0
+            Do While (i < Me.CommandCollection.Length)
+                If (Not (Me.CommandCollection(i)) Is Nothing) Then
+                    CType(Me.CommandCollection(i),Global.MySql.Data.MySqlClient.MySqlCommand).Connection = value
+                End If
+                i = (i + 1)
+            Loop
+        End Set
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Property Transaction() As Global.MySql.Data.MySqlClient.MySqlTransaction
+        Get
+            Return Me._transaction
+        End Get
+        Set
+            Me._transaction = value
+            Dim i As Integer = 0
+            Do While (i < Me.CommandCollection.Length)
+                Me.CommandCollection(i).Transaction = Me._transaction
+                i = (i + 1)
+            Loop
+            If ((Not (Me.Adapter) Is Nothing)  _
+                        AndAlso (Not (Me.Adapter.DeleteCommand) Is Nothing)) Then
+                Me.Adapter.DeleteCommand.Transaction = Me._transaction
+            End If
+            If ((Not (Me.Adapter) Is Nothing)  _
+                        AndAlso (Not (Me.Adapter.InsertCommand) Is Nothing)) Then
+                Me.Adapter.InsertCommand.Transaction = Me._transaction
+            End If
+            If ((Not (Me.Adapter) Is Nothing)  _
+                        AndAlso (Not (Me.Adapter.UpdateCommand) Is Nothing)) Then
+                Me.Adapter.UpdateCommand.Transaction = Me._transaction
+            End If
+        End Set
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Protected ReadOnly Property CommandCollection() As Global.MySql.Data.MySqlClient.MySqlCommand()
+        Get
+            If (Me._commandCollection Is Nothing) Then
+                Me.InitCommandCollection
+            End If
+            Return Me._commandCollection
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Public Property ClearBeforeFill() As Boolean
+        Get
+            Return Me._clearBeforeFill
+        End Get
+        Set
+            Me._clearBeforeFill = value
+        End Set
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Private Sub InitAdapter()
+        Me._adapter = New Global.MySql.Data.MySqlClient.MySqlDataAdapter
+        Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping
+        tableMapping.SourceTable = "Table"
+        tableMapping.DataSetTable = "categorias"
+        tableMapping.ColumnMappings.Add("categoriaid", "categoriaid")
+        tableMapping.ColumnMappings.Add("nome", "nome")
+        Me._adapter.TableMappings.Add(tableMapping)
+        Me._adapter.DeleteCommand = New Global.MySql.Data.MySqlClient.MySqlCommand
+        Me._adapter.DeleteCommand.Connection = Me.Connection
+        Me._adapter.DeleteCommand.CommandText = "DELETE FROM `cadastro`.`categorias` WHERE ((`categoriaid` = @Original_categoriai"& _ 
+            "d) AND (`nome` = @Original_nome))"
+        Me._adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+        Dim param As Global.MySql.Data.MySqlClient.MySqlParameter = New Global.MySql.Data.MySqlClient.MySqlParameter
+        param.ParameterName = "@Original_categoriaid"
+        param.DbType = Global.System.Data.DbType.UInt32
+        param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.UInt32
+        param.IsNullable = true
+        param.SourceColumn = "categoriaid"
+        param.SourceVersion = Global.System.Data.DataRowVersion.Original
+        Me._adapter.DeleteCommand.Parameters.Add(param)
+        param = New Global.MySql.Data.MySqlClient.MySqlParameter
+        param.ParameterName = "@Original_nome"
+        param.DbType = Global.System.Data.DbType.[String]
+        param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.VarChar
+        param.IsNullable = true
+        param.SourceColumn = "nome"
+        param.SourceVersion = Global.System.Data.DataRowVersion.Original
+        Me._adapter.DeleteCommand.Parameters.Add(param)
+        Me._adapter.InsertCommand = New Global.MySql.Data.MySqlClient.MySqlCommand
+        Me._adapter.InsertCommand.Connection = Me.Connection
+        Me._adapter.InsertCommand.CommandText = "INSERT INTO `cadastro`.`categorias` (`nome`) VALUES (@nome)"
+        Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+        param = New Global.MySql.Data.MySqlClient.MySqlParameter
+        param.ParameterName = "@nome"
+        param.DbType = Global.System.Data.DbType.[String]
+        param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.VarChar
+        param.IsNullable = true
+        param.SourceColumn = "nome"
+        Me._adapter.InsertCommand.Parameters.Add(param)
+        Me._adapter.UpdateCommand = New Global.MySql.Data.MySqlClient.MySqlCommand
+        Me._adapter.UpdateCommand.Connection = Me.Connection
+        Me._adapter.UpdateCommand.CommandText = "UPDATE `cadastro`.`categorias` SET `nome` = @nome WHERE ((`categoriaid` = @Origi"& _ 
+            "nal_categoriaid) AND (`nome` = @Original_nome))"
+        Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+        param = New Global.MySql.Data.MySqlClient.MySqlParameter
+        param.ParameterName = "@nome"
+        param.DbType = Global.System.Data.DbType.[String]
+        param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.VarChar
+        param.IsNullable = true
+        param.SourceColumn = "nome"
+        Me._adapter.UpdateCommand.Parameters.Add(param)
+        param = New Global.MySql.Data.MySqlClient.MySqlParameter
+        param.ParameterName = "@Original_categoriaid"
+        param.DbType = Global.System.Data.DbType.UInt32
+        param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.UInt32
+        param.IsNullable = true
+        param.SourceColumn = "categoriaid"
+        param.SourceVersion = Global.System.Data.DataRowVersion.Original
+        Me._adapter.UpdateCommand.Parameters.Add(param)
+        param = New Global.MySql.Data.MySqlClient.MySqlParameter
+        param.ParameterName = "@Original_nome"
+        param.DbType = Global.System.Data.DbType.[String]
+        param.MySqlDbType = Global.MySql.Data.MySqlClient.MySqlDbType.VarChar
+        param.IsNullable = true
+        param.SourceColumn = "nome"
+        param.SourceVersion = Global.System.Data.DataRowVersion.Original
+        Me._adapter.UpdateCommand.Parameters.Add(param)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Private Sub InitConnection()
+        Me._connection = New Global.MySql.Data.MySqlClient.MySqlConnection
+        Me._connection.ConnectionString = My.MySettings.Default.cadastroConnectionString
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Private Sub InitCommandCollection()
+        Me._commandCollection = New Global.MySql.Data.MySqlClient.MySqlCommand(0) {}
+        Me._commandCollection(0) = New Global.MySql.Data.MySqlClient.MySqlCommand
+        Me._commandCollection(0).Connection = Me.Connection
+        Me._commandCollection(0).CommandText = "SELECT `categoriaid`, `nome` FROM `cadastro`.`categorias`"
+        Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+    Public Overloads Overridable Function Fill(ByVal dataTable As cadastroDataSet.categoriasDataTable) As Integer
+        Me.Adapter.SelectCommand = Me.CommandCollection(0)
+        If (Me.ClearBeforeFill = true) Then
+            dataTable.Clear
+        End If
+        Dim returnValue As Integer = Me.Adapter.Fill(dataTable)
+        Return returnValue
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+    Public Overloads Overridable Function GetData() As cadastroDataSet.categoriasDataTable
+        Me.Adapter.SelectCommand = Me.CommandCollection(0)
+        Dim dataTable As cadastroDataSet.categoriasDataTable = New cadastroDataSet.categoriasDataTable
+        Me.Adapter.Fill(dataTable)
+        Return dataTable
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Overloads Overridable Function Update(ByVal dataTable As cadastroDataSet.categoriasDataTable) As Integer
+        Return Me.Adapter.Update(dataTable)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Overloads Overridable Function Update(ByVal dataSet As cadastroDataSet) As Integer
+        Return Me.Adapter.Update(dataSet, "categorias")
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Overloads Overridable Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
+        Return Me.Adapter.Update(New Global.System.Data.DataRow() {dataRow})
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+        Return Me.Adapter.Update(dataRows)
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
+    Public Overloads Overridable Function Delete(ByVal Original_categoriaid As UInteger, ByVal Original_nome As String) As Integer
+        Me.Adapter.DeleteCommand.Parameters(0).Value = CType(Original_categoriaid,UInteger)
+        If (Original_nome Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("Original_nome")
+        Else
+            Me.Adapter.DeleteCommand.Parameters(1).Value = CType(Original_nome,String)
+        End If
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
+        If ((Me.Adapter.DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.Adapter.DeleteCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.Adapter.DeleteCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.Adapter.DeleteCommand.Connection.Close
+            End If
+        End Try
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
+    Public Overloads Overridable Function Insert(ByVal nome As String) As Integer
+        If (nome Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("nome")
+        Else
+            Me.Adapter.InsertCommand.Parameters(0).Value = CType(nome,String)
+        End If
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
+        If ((Me.Adapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.Adapter.InsertCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.Adapter.InsertCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.Adapter.InsertCommand.Connection.Close
+            End If
+        End Try
+    End Function
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+     Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+    Public Overloads Overridable Function Update(ByVal nome As String, ByVal Original_categoriaid As UInteger, ByVal Original_nome As String) As Integer
+        If (nome Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("nome")
+        Else
+            Me.Adapter.UpdateCommand.Parameters(0).Value = CType(nome,String)
+        End If
+        Me.Adapter.UpdateCommand.Parameters(1).Value = CType(Original_categoriaid,UInteger)
+        If (Original_nome Is Nothing) Then
+            Throw New Global.System.ArgumentNullException("Original_nome")
+        Else
+            Me.Adapter.UpdateCommand.Parameters(2).Value = CType(Original_nome,String)
+        End If
+        Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
+        If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                    <> Global.System.Data.ConnectionState.Open) Then
+            Me.Adapter.UpdateCommand.Connection.Open
+        End If
+        Try 
+            Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
+            Return returnValue
+        Finally
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.Adapter.UpdateCommand.Connection.Close
+            End If
+        End Try
+    End Function
+End Class
