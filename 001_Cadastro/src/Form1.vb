@@ -232,7 +232,7 @@ Public Class Form1
             conStr = My.Settings.CadastroConnectionString.ToString()
             ' The delete runs only after the user answers Yes to this prompt.
             If MsgBox("Confirma a exclusão do cliente de codigo igual a " & lstbClientes.SelectedValue.ToString(), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                sbSql = "DELETE FROM Clientes WHERE clienteID = " + lstbClientes.SelectedValue
+                sbSql = "DELETE FROM Clientes WHERE clienteID = " & lstbClientes.SelectedValue
                 Dim connection As New SqlClient.SqlConnection(conStr)
                 Dim command As New SqlClient.SqlCommand(sbSql, connection)
                 Try
