@@ -53,7 +53,7 @@ Public Class Form1
                 TelefoneTextBox.Text = objDataReader("telefone").ToString
                 EmailTextBox.Text = objDataReader("email").ToString
                 sexoTextBox.Text = objDataReader("sexo").ToString
-                NascimentoDateTimePicker.Text = objDataReader("nascimento").ToString
+                NascimentoDateTimePicker.Value = objDataReader("nascimento")
             End If
         Catch ex As Exception
             MsgBox("Erro ao obter dados dos clientes. Erro : " & ex.Message)
