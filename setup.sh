@@ -18,7 +18,7 @@ trap 'kill "${started[@]}" 2>/dev/null || true' EXIT
 start_display() {
     if [ -z "$DISPLAY" ]; then
         export DISPLAY=:99
-        Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+        Xvfb :99 -screen 0 1280x1024x24 -noreset >/dev/null 2>&1 &
         started+=($!)
         for _ in $(seq 50); do xwininfo -root >/dev/null 2>&1 && break; sleep 0.2; done
     fi

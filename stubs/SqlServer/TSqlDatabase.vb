@@ -13,6 +13,9 @@ Public Class TSqlDatabase
     Public Sub New()
         Connection.Open()
         Connection.CreateFunction(Of String, Object, Object)("tsql_convert", AddressOf Convert)
+        ' LIKE without regard to case, accented letters too, as in SQL Server's usual collations.
+        Connection.CreateFunction(Of String, String, Boolean)("like", Function(pattern, text) pattern IsNot Nothing AndAlso text IsNot Nothing AndAlso
+            Regex.IsMatch(text, "^" & Regex.Escape(pattern).Replace("%", ".*").Replace("_", ".") & "$", RegexOptions.IgnoreCase Or RegexOptions.Singleline))
     End Sub
 
     ''' <summary>

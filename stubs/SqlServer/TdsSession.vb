@@ -34,7 +34,9 @@ Public Class TdsSession
                 Send(CType(answer.BaseStream, MemoryStream).ToArray())
                 message = ReadMessage(type)
             Loop
-        Catch ex As IOException
+        Catch ex As Exception
+            ' The client went away, or sent what this stand-in does not read: its connection ends.
+            If Not TypeOf ex Is IOException Then Console.Error.WriteLine(ex.ToString())
         Finally
             database.Dispose()
             client.Close()
