@@ -113,8 +113,7 @@ Public Class TdsSession
         Dim nameLength As UShort = reader.ReadUInt16()
         Dim procedure As String = If(nameLength = &HFFFF, "#" & reader.ReadUInt16(), Encoding.Unicode.GetString(reader.ReadBytes(nameLength * 2)))
         reader.ReadUInt16()
-        Dim statement As Object = Nothing
-        Dim parameters As New Dictionary(Of String, Object)
+        Dim values As New List(Of KeyValuePair(Of String, Object))
         Try
             If procedure <> "#10" AndAlso procedure.ToLowerInvariant() <> "sp_executesql" Then
                 Throw New TSqlError(2812, "Could not find stored procedure '" & procedure & "'.")
@@ -122,18 +121,15 @@ Public Class TdsSession
             Do While reader.BaseStream.Position < message.Length
                 Dim name As String = Encoding.Unicode.GetString(reader.ReadBytes(reader.ReadByte() * 2))
                 reader.ReadByte()
-                Dim value As Object = ReadValue(reader)
-                If statement Is Nothing Then statement = value Else parameters(name) = value
+                values.Add(New KeyValuePair(Of String, Object)(name, ReadValue(reader)))
             Loop
         Catch ex As TSqlError
             ErrorToken(answer, ex)
             Done(answer, &HFE, 2, 0, 0)
             Return
         End Try
-        ' The second parameter declares the others: SQLite needs no declarations.
-        parameters.Remove("")
-        parameters.Remove("@params")
-        Execute(database, CStr(statement), parameters, &HFF, answer)
+        ' The first parameter is the statement; the second declares the others, which SQLite does without.
+        Execute(database, CStr(values(0).Value), values.Skip(2).ToDictionary(Function(p) p.Key, Function(p) p.Value), &HFF, answer)
         answer.Write(CByte(&H79)) : answer.Write(0)
         Done(answer, &HFE, 0, 0, 0)
     End Sub
