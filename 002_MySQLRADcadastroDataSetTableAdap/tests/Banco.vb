@@ -8,21 +8,20 @@ Public Module Banco
     ''' </summary>
     Public Sub Guarda(ParamArray categorias As String())
         Dim produtos As New produtosTableAdapter
-        Dim tabela As DataTable = produtos.GetData()
-        For Each linha As DataRow In tabela.Rows
-            linha.Delete()
-        Next
-        produtos.Update(tabela)
+        produtos.Update(Apagadas(produtos.GetData()))
         Dim adapter As New categoriasTableAdapter
-        tabela = adapter.GetData()
-        For Each linha As DataRow In tabela.Rows
-            linha.Delete()
-        Next
-        adapter.Update(tabela)
+        adapter.Update(Apagadas(adapter.GetData()))
         For Each nome As String In categorias
             adapter.Insert(nome)
         Next
     End Sub
+
+    Private Function Apagadas(Of T As DataTable)(tabela As T) As T
+        For Each linha As DataRow In tabela.Rows
+            linha.Delete()
+        Next
+        Return tabela
+    End Function
 
     Public Function Linhas(tabela As DataTable) As String()
         Return tabela.Rows.Cast(Of DataRow).Select(Function(linha) String.Join("|", linha.ItemArray.Skip(1))).OrderBy(Function(n) n).ToArray()
