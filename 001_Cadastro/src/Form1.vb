@@ -161,10 +161,12 @@ Public Class Form1
                         ' Only a successful insert leaves save mode. On an error the caption stays
                         ' "Salvar", so pressing it again retries with the same fields.
                         btnIncluir.Text = "Incluir"
+                        lstbClientes.Enabled = True
                     Catch ex As Exception
                         MsgBox(ex.Message)
+                    Finally
+                        connection.Close()
                     End Try
-                    lstbClientes.Enabled = True
                 Else
                     MsgBox("Dados incompletos.")
                     lstbClientes.Enabled = True
@@ -215,6 +217,8 @@ Public Class Form1
                     MsgBox("Cliente alterado com sucesso.")
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                Finally
+                    connection.Close()
                 End Try
             Else
                 MsgBox("Dados incompletos")
@@ -242,6 +246,8 @@ Public Class Form1
                     btnIncluir.Text = "Incluir"
                 Catch ex As Exception
                     MsgBox("Não foi possível excluir o cliente." & vbCrLf & ex.Message)
+                Finally
+                    connection.Close()
                 End Try
             End If
         Else

@@ -81,6 +81,7 @@ Public Class Form1Tests
             tela.Escreve("sexoTextBox", "M")
             Assert.StartsWith("Conversion failed when converting the nvarchar value 'M' to data type bit.", tela.Clica("btnIncluir").Single())
             Assert.Equal("Salvar", tela.Texto("btnIncluir"))
+            Assert.False(tela.Controle(Of ListBox)("lstbClientes").Enabled)
         End Using
         Assert.Empty(Clientes().Rows)
     End Sub

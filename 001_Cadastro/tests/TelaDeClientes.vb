@@ -79,17 +79,20 @@ End Class
 Public Module Banco
 
     ' Mono reads application settings from the config file of the program that started, here the
-    ' test runner: hand My.Settings the connection string of Cadastro's own config file.
+    ' test runner: hand My.Settings the connection string of Cadastro's own config file. With one
+    ' connection in the pool, a job that leaves its connection open makes the next one time out.
     Sub New()
         Dim secao = CType(ConfigurationManager.GetSection("applicationSettings/Cadastro.My.MySettings"), ClientSettingsSection)
         Dim settings = CType(GetType(Form1).Assembly.GetType("Cadastro.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
-        settings("CadastroConnectionString") = secao.Settings.Get("CadastroConnectionString").Value.ValueXml.InnerText
+        settings("CadastroConnectionString") = secao.Settings.Get("CadastroConnectionString").Value.ValueXml.InnerText & ";Max Pool Size=1;Connect Timeout=3"
     End Sub
 
     ''' <summary>
     ''' Leaves in Clientes only customers of these names, each with the same other fields.
     ''' </summary>
     Public Sub Guarda(ParamArray nomes As String())
+        ' A new pool, so that a connection left open fails only the test whose job left it.
+        SqlClient.SqlConnection.ClearAllPools()
         Dim adapter As New CadastroDataSetTableAdapters.ClientesTableAdapter
         Dim tabela As CadastroDataSet.ClientesDataTable = adapter.GetData()
         For Each linha As DataRow In tabela.Rows
