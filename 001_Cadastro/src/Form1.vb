@@ -9,11 +9,11 @@ Public Class Form1
             ErrorProvider1.SetError(txtProcuraClientePorNome, "")
 
             'executa o método preenche
-            Dim x As New CadastroDataSetTableAdapters.ClientesTableAdapter
+            Dim clientesAdapter As New CadastroDataSetTableAdapters.ClientesTableAdapter
             ' The pattern is wrapped in % so the name matches anywhere. For example, "an" becomes
             ' "%an%" and finds "Ana" and "Luana". DataSource is set before DisplayMember and
             ' ValueMember, which is why the selection handler needs its guard.
-            lstbClientes.DataSource = x.GetDataByNome("%" & txtProcuraClientePorNome.Text & "%")
+            lstbClientes.DataSource = clientesAdapter.GetDataByNome("%" & txtProcuraClientePorNome.Text & "%")
             lstbClientes.DisplayMember = "nome"
             lstbClientes.ValueMember = "clienteID"
             lstbClientes.Refresh()
