@@ -109,10 +109,8 @@ Public Class Form1
     End Sub
 
     Private Sub btnIncluir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIncluir.Click
-        Dim msg As String
         Dim sbSql As String
         sbSql = ""
-        msg = ""
         Dim conStr As String
         conStr = My.Settings.CadastroConnectionString.ToString()
         ' The button text is the mode flag: "Incluir" starts an entry and "Salvar" saves it.
